@@ -147,7 +147,7 @@ Public Class Form1
             For Each dir In System.IO.Directory.GetDirectories(sfolder)
                 ' The child path is rebuilt from sfolder plus the last segment of dir. The subdirs
                 ' flag set for this scan applies at every depth.
-                check(sfolder & dir.Substring(dir.LastIndexOf("\")))
+                check(sfolder & dir.Substring(dir.LastIndexOf(Path.DirectorySeparatorChar)))
             Next
         End If
 

@@ -1,0 +1,12 @@
+Public Class Regis
+
+    Public Sub New(ByVal f As Single)
+        InitializeComponent()
+        About.ScaleBox(Me, f)
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Close()
+    End Sub
+
+End Class
