@@ -117,29 +117,30 @@ Public Class Form1Tests
     Public Sub AboutShowsItsValuesAtTheViewScale()
         Dim form As Form1 = Shown()
         Dim about As About = CType(BoxOf(form.AboutToolStripMenuItem), About)
-        Assert.Equal("Version " & Application.ProductVersion, about.Label2.Text)
+        Dim version As String = CType(Attribute.GetCustomAttribute(GetType(Form1).Assembly, GetType(AssemblyInformationalVersionAttribute)), AssemblyInformationalVersionAttribute).InformationalVersion
+        Assert.Equal("Version " & version, about.Label2.Text)
         Assert.Equal(CStr(Member(form, "copyright")), about.Label3.Text)
         Assert.Equal("mailto:info@stylesoft.example", about.LinkLabel1.Text)
         Assert.Equal("http://www.stylesoft.example/yamaha/software/sff", about.LinkLabel2.Text)
 
         form.LargeToolStripMenuItem.PerformClick()
         Dim f As Single = CSng(Member(form, "f"))
-        Dim large As Form = BoxOf(form.AboutToolStripMenuItem)
+        Dim large As About = CType(BoxOf(form.AboutToolStripMenuItem), About)
         Assert.InRange(large.ClientSize.Width, about.ClientSize.Width * f - 1, about.ClientSize.Width * f + 1)
-        Assert.Equal(about.Label2.Font.Size * f, large.Controls(1).Font.Size, 2)
+        Assert.Equal(about.Label2.Font.Size * f, large.Label2.Font.Size, 2)
         form.Dispose()
     End Sub
 
     <Fact>
     Public Sub RegistrationBoxGrowsWithTheViewScale()
         Dim form As Form1 = Shown()
-        Dim normal As Form = BoxOf(form.RegistrationToolStripMenuItem)
+        Dim normal As Regis = CType(BoxOf(form.RegistrationToolStripMenuItem), Regis)
         Assert.Equal("Registration", normal.Text)
         form.EvenLargerToolStripMenuItem.PerformClick()
         Dim f As Single = CSng(Member(form, "f"))
-        Dim large As Form = BoxOf(form.RegistrationToolStripMenuItem)
+        Dim large As Regis = CType(BoxOf(form.RegistrationToolStripMenuItem), Regis)
         Assert.InRange(large.ClientSize.Height, normal.ClientSize.Height * f - 1, normal.ClientSize.Height * f + 1)
-        Assert.Equal(normal.Controls(0).Font.Size * f, large.Controls(0).Font.Size, 2)
+        Assert.Equal(normal.Label1.Font.Size * f, large.Label1.Font.Size, 2)
         form.Dispose()
     End Sub
 
