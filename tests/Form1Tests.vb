@@ -1,12 +1,17 @@
 ' The jobs of Form1 as the program creates and shows it, with the settings file in a temporary
 ' folder (Mono takes ApplicationData from XDG_CONFIG_HOME).
 Public Class Form1Tests
+    Implements IDisposable
 
     Private ReadOnly appData As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
 
     Public Sub New()
         Directory.CreateDirectory(appData)
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", appData)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(appData, True)
     End Sub
 
     Private Shared Function Member(ByVal form As Object, ByVal name As String) As Object
