@@ -48,19 +48,18 @@ Public Class Form1
         userFile = New FileInfo(userFileName)
 
         ' The old settings file is moved into the new folder before userFile is read, so its level
-        ' still applies.
+        ' still applies, unless the new file already exists and keeps its own level.
         Dim o As New FileInfo(System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\MusicFinderFileManagerData.ini")
-        If o.Exists Then
+        If o.Exists AndAlso Not File.Exists(userFileName) Then
             o.MoveTo(userFileName)
         End If
 
         If userFile.Exists Then
             Dim file As StreamReader = New StreamReader(userFileName, True)
             Dim f_level As Integer
-            ' Every line is read and the last one wins. A non-numeric line makes CInt throw during
-            ' Load.
+            ' Every line is read and the last one wins. A non-numeric line counts as level 0.
             Do While file.Peek <> -1
-                f_level = CInt(file.ReadLine)
+                Integer.TryParse(file.ReadLine, f_level)
                 f = CSng(Math.Pow(step_f, f_level))
             Loop
             file.Close()
@@ -81,7 +80,7 @@ Public Class Form1
         ' The list is cleared before the dialog, so cancelling leaves it empty.
         liste.Clear()
         ListBox1.Items.Clear()
-        FolderBrowserDialog1.ShowDialog()
+        If FolderBrowserDialog1.ShowDialog() <> DialogResult.OK Then Return
         Dim sfolder As String = FolderBrowserDialog1.SelectedPath
         If sfolder <> "" Then
             If MessageBox.Show("Include Subfolders ?", "User choice", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
@@ -147,7 +146,11 @@ Public Class Form1
             For Each dir In System.IO.Directory.GetDirectories(sfolder)
                 ' The child path is rebuilt from sfolder plus the last segment of dir. The subdirs
                 ' flag set for this scan applies at every depth.
-                check(sfolder & dir.Substring(dir.LastIndexOf(Path.DirectorySeparatorChar)))
+                Try
+                    check(sfolder & dir.Substring(dir.LastIndexOf(Path.DirectorySeparatorChar)))
+                Catch ex As UnauthorizedAccessException
+                    ' A subfolder that may not be read is left out of the list.
+                End Try
             Next
         End If
 

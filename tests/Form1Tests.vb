@@ -65,6 +65,13 @@ Public Class Form1Tests
         Assert.Equal(CSng(Member(form, "step_f")), CSng(Member(form, "f")))
         Assert.Equal("1", File.ReadAllText(Path.Combine(appData, "selverix", "StyleFormatFinderUI.ini")))
         form.Dispose()
+
+        ' With the new file there too, the old one stays where it is and the new level is kept.
+        File.WriteAllText(Path.Combine(appData, "MusicFinderFileManagerData.ini"), "2")
+        Dim again As Form1 = Shown()
+        Assert.True(File.Exists(Path.Combine(appData, "MusicFinderFileManagerData.ini")))
+        Assert.Equal(CSng(Member(again, "step_f")), CSng(Member(again, "f")))
+        again.Dispose()
     End Sub
 
     <Fact>
@@ -107,6 +114,8 @@ Public Class Form1Tests
         WriteMidi(Path.Combine(folder, "e.mid"), "SFF1")
         File.WriteAllText(Path.Combine(folder, "f.sty"), "not a MIDI file")
         WriteMidi(Path.Combine(folder, "sub", "g.fps"), "SFF1")
+        ' A subfolder that may not be read, even by root: another process's map_files.
+        Process.Start("ln", "-s /proc/1/map_files " & Path.Combine(folder, "locked")).WaitForExit()
 
         Dim form As New Form1
         form.RadioButton2.Checked = True
