@@ -203,21 +203,21 @@ Public Class Form1
         AboutForm.ShowDialog(Me)
     End Sub
 
-    Private Sub MenuItem43_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NormalToolStripMenuItem.Click
+    Private Sub NormalToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NormalToolStripMenuItem.Click
         ' Levels 0 to 5 use f = step_f ^ level, matching the Pow in Load, and are persisted as
         ' that level.
         f = CSng(1)
         mainScale(f, 0)
     End Sub
-    Private Sub MenuItem44_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LargeToolStripMenuItem.Click
+    Private Sub LargeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LargeToolStripMenuItem.Click
         f = CSng(1) * step_f
         mainScale(f, 1)
     End Sub
-    Private Sub MenuItem45_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LargerToolStripMenuItem.Click
+    Private Sub LargerToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LargerToolStripMenuItem.Click
         f = CSng(1) * step_f * step_f
         mainScale(f, 2)
     End Sub
-    Private Sub MenuItem46_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LargestToolStripMenuItem.Click
+    Private Sub LargestToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LargestToolStripMenuItem.Click
         f = CSng(1) * step_f * step_f * step_f
         mainScale(f, 3)
     End Sub
