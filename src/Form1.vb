@@ -49,9 +49,9 @@ Public Class Form1
 
         ' The old settings file is moved into the new folder before userFile is read, so its level
         ' still applies, unless the new file already exists and keeps its own level.
-        Dim o As New FileInfo(System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\MusicFinderFileManagerData.ini")
-        If o.Exists AndAlso Not File.Exists(userFileName) Then
-            o.MoveTo(userFileName)
+        Dim oldFile As New FileInfo(System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\MusicFinderFileManagerData.ini")
+        If oldFile.Exists AndAlso Not File.Exists(userFileName) Then
+            oldFile.MoveTo(userFileName)
         End If
 
         If userFile.Exists Then
@@ -67,11 +67,11 @@ Public Class Form1
             mainScale(f, f_level)
         End If
 
-        Dim copyrightVersion() As Object = Reflection.Assembly.GetExecutingAssembly.GetCustomAttributes(GetType(AssemblyCopyrightAttribute), False)
-        If copyrightVersion.Length = 0 Then
+        Dim copyrightAttributes() As Object = Reflection.Assembly.GetExecutingAssembly.GetCustomAttributes(GetType(AssemblyCopyrightAttribute), False)
+        If copyrightAttributes.Length = 0 Then
             copyright = "© Example Author"
         Else
-            copyright = CType(copyrightVersion(0), AssemblyCopyrightAttribute).Copyright
+            copyright = CType(copyrightAttributes(0), AssemblyCopyrightAttribute).Copyright
         End If
 
     End Sub
@@ -112,11 +112,11 @@ Public Class Form1
 
                     ' Only markers in the first track are examined. The first SFF1 or SFF2 marker
                     ' decides, and a file with neither is not listed.
-                    Dim t_ As MidiTrack = MidiSequence.Import(file.ToString).GetTracks()(0)
+                    Dim track As MidiTrack = MidiSequence.Import(file.ToString).GetTracks()(0)
                     Dim x As Integer
-                    For x = 0 To t_.Events.Count - 1
-                        If TypeOf t_.Events(x) Is Marker Then
-                            Dim m As Marker = CType(t_.Events(x), Marker)
+                    For x = 0 To track.Events.Count - 1
+                        If TypeOf track.Events(x) Is Marker Then
+                            Dim m As Marker = CType(track.Events(x), Marker)
                             If m.Text = "SFF2" Then
                                 ' The view choice is fixed into the text at scan time. Switching
                                 ' it later changes nothing until the next scan.
@@ -230,9 +230,9 @@ Public Class Form1
         mainScale(f, 5)
     End Sub
 
-    Private Sub mainScale(ByVal f As Single, ByVal sze As Integer)
+    Private Sub mainScale(ByVal f As Single, ByVal level As Integer)
         Dim file As StreamWriter = New StreamWriter(userFileName, False)
-        file.Write(sze)
+        file.Write(level)
         file.Close()
 
         ' Me.Scale multiplies the current size, so the factor is taken relative to the present
@@ -248,7 +248,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub ScaleUI(ByVal f As Single)
+    Private Sub ScaleUI(ByVal scalerFactor As Single)
         Dim ctrl As Control
 
         ' Only top-level controls get their font rescaled here.
@@ -256,9 +256,9 @@ Public Class Form1
             Dim fname As String = ctrl.Font.Name
             Dim fsize As Single = ctrl.Font.Size
             If ctrl.Font.Bold Then
-                ctrl.Font = New System.Drawing.Font(fname, f * fsize, System.Drawing.FontStyle.Bold)
+                ctrl.Font = New System.Drawing.Font(fname, scalerFactor * fsize, System.Drawing.FontStyle.Bold)
             Else
-                ctrl.Font = New System.Drawing.Font(fname, f * fsize)
+                ctrl.Font = New System.Drawing.Font(fname, scalerFactor * fsize)
             End If
         Next ctrl
 
