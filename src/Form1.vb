@@ -9,7 +9,7 @@ Public Class Form1
 
     Dim subdirs As Boolean
     Dim liste As New ArrayList
-    Dim f As Single = CSng(1)
+    Dim f As Single = 1
     Dim step_f As Single
     Dim me_width, me_height As Integer
     Dim userFileFolder As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\selverix"
@@ -206,27 +206,27 @@ Public Class Form1
     Private Sub NormalToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NormalToolStripMenuItem.Click
         ' Levels 0 to 5 use f = step_f ^ level, matching the Pow in Load, and are persisted as
         ' that level.
-        f = CSng(1)
+        f = 1
         mainScale(f, 0)
     End Sub
     Private Sub LargeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LargeToolStripMenuItem.Click
-        f = CSng(1) * step_f
+        f = step_f
         mainScale(f, 1)
     End Sub
     Private Sub LargerToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LargerToolStripMenuItem.Click
-        f = CSng(1) * step_f * step_f
+        f = step_f * step_f
         mainScale(f, 2)
     End Sub
     Private Sub LargestToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LargestToolStripMenuItem.Click
-        f = CSng(1) * step_f * step_f * step_f
+        f = step_f * step_f * step_f
         mainScale(f, 3)
     End Sub
     Private Sub EvenLargerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EvenLargerToolStripMenuItem.Click
-        f = CSng(1) * step_f * step_f * step_f * step_f
+        f = step_f * step_f * step_f * step_f
         mainScale(f, 4)
     End Sub
     Private Sub SuperLargeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SuperLargeToolStripMenuItem.Click
-        f = CSng(1) * step_f * step_f * step_f * step_f * step_f
+        f = step_f * step_f * step_f * step_f * step_f
         mainScale(f, 5)
     End Sub
 
@@ -238,11 +238,8 @@ Public Class Form1
         ' Me.Scale multiplies the current size, so the factor is taken relative to the present
         ' width to reach f times the load-time width. Example: load width 752, current width 990,
         ' and f = 1.148 give 1.148 × 752 / 990 ≈ 0.87.
-        Dim scalerFactor As Single = CSng(f * me_width / Me.Width)
-        Dim Size As New System.Drawing.SizeF
-        Size.Height = scalerFactor
-        Size.Width = scalerFactor
-        Me.Scale(Size)
+        Dim scalerFactor As Single = f * me_width / Me.Width
+        Me.Scale(New System.Drawing.SizeF(scalerFactor, scalerFactor))
 
         ScaleUI(scalerFactor)
 
